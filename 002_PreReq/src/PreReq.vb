@@ -11,11 +11,11 @@ Public Class PreReq
         ProgressBar1.Value = 0
 
         Try
-            If Not (IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WELVOLIA\")) Then
-                IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WELVOLIA\")
+            If Not (IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\")) Then
+                IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\")
             End If
         Catch ex As Exception
-            MsgBox("Failed to create WELVOLIA directory in \Appdata\Local")
+            MsgBox("Failed to create WSI directory in \Appdata\Local")
         End Try
 
         ' If createUser fails, End stops the process at once, so Repo.xml is never attempted and
@@ -48,12 +48,12 @@ Public Class PreReq
     Public Sub createUser()
         ' The Config folder is created here too, so this step does not depend on the earlier
         ' directory step having succeeded.
-        If Not (IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WELVOLIA\Config\")) Then
-            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WELVOLIA\Config\")
+        If Not (IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Config\")) Then
+            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Config\")
         End If
 
         Dim Downloads As String
-        Dim FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WELVOLIA\Config\User.xml"
+        Dim FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Config\User.xml"
         ' Opening the writer on a path creates the file, replacing any existing User.xml.
         Dim writer As New XmlTextWriter(FilePath, System.Text.Encoding.UTF8)
 
@@ -75,11 +75,11 @@ Public Class PreReq
     End Sub
 
     Public Sub createRepo()
-        If Not (IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WELVOLIA\Config\")) Then
-            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WELVOLIA\Config\")
+        If Not (IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Config\")) Then
+            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Config\")
         End If
 
-        Dim FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WELVOLIA\Config\Repo.xml"
+        Dim FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Config\Repo.xml"
         Dim writer As New XmlTextWriter(FilePath, System.Text.Encoding.UTF8)
         writer.WriteStartDocument(True)
         writer.Formatting = Formatting.Indented

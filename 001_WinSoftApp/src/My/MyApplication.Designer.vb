@@ -18,7 +18,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateSplashScreen()
-            Me.SplashScreen = My.Forms.splash
+            Me.SplashScreen = My.Forms.SplashScreen
         End Sub
     End Class
 End Namespace
