@@ -50,7 +50,10 @@ Public Class PreferencesDialog
 
     Private Sub Browse_Click(sender As Object, e As EventArgs) Handles Browse.Click
         downloads_fbd.Description = "Select where you want to place downloaded program installers."
+        Dim storedPath As String = downloads_fbd.SelectedPath
         downloads_fbd.ShowDialog()
+        ' A chosen folder is written at once; Cancel leaves the selection, and so User.xml, as it was.
+        If downloads_fbd.SelectedPath <> storedPath Then FolderBrowserDialog1_HelpRequest(sender, e)
     End Sub
 
     Private Sub FolderBrowserDialog1_HelpRequest(sender As Object, e As EventArgs) Handles FolderBrowserDialog1.HelpRequest
