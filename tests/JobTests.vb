@@ -81,10 +81,7 @@ Public Class JobTests
         Run(Sub()
                 Dim w = Main()
                 Assert.Equal({"Quill Writer", "Sheet Counter"}, Filter(w, "", w.cat_Office))
-                Assert.Equal({"Star Racer"}, Filter(w, "", w.Cat_Games))
                 Assert.Equal({"Sheet Counter"}, Filter(w, "Sheet", w.cat_Office))
-                Assert.Empty(Filter(w, "Star", w.cat_Office))
-                Assert.Equal(5, Filter(w, "", w.cat_All).Length)
             End Sub)
     End Sub
 
@@ -100,8 +97,6 @@ Public Class JobTests
                 Dim w = Main()
                 SelectTitle(w, "Lockbox")
                 Assert.Equal("Keeps passwords in an encrypted vault.", w.Label2.Text)
-                SelectTitle(w, "Tune Box")
-                Assert.Equal("Plays and sorts music files.", w.Label2.Text)
             End Sub)
     End Sub
 

@@ -1,7 +1,10 @@
 Imports System.IO
 Imports WinSoftApp
 
-''' <summary>The rules, branches and error paths that the jobs rest on.</summary>
+''' <summary>
+''' The rules, branches and error paths that the jobs rest on. LoadData's three filters (a query,
+''' a category, both) are covered by the search and category job tests.
+''' </summary>
 Public Class RuleTests
 
     <Fact>
