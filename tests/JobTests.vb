@@ -175,20 +175,16 @@ Public Class JobTests
         Assert.True(available)
         Assert.Equal("New Version Available!", status)
         Assert.True(File.Exists(Local & "/WSI/Update/WSI_Setup_6.exe"))
-        Assert.Contains("Update\WSI_Setup_6.exe", Started("Update\WSI_Setup_6.exe", Count(before) + 1))
+        Assert.Contains("Update\WSI_Setup_6.exe", Started("Update\WSI_Setup_6.exe", Lines(before, "Update\WSI_Setup_6.exe") + 1))
         Assert.True(w.IsDisposed)
     End Sub
-
-    Private Function Count(ByVal log As String) As Integer
-        Return log.Split({vbLf}, StringSplitOptions.None).Count(Function(l) l.Contains("Update\WSI_Setup_6.exe"))
-    End Function
 
     <Fact>
     Public Sub AutoUpdateDialogTellsTheBuildsTogglesTheNotificationAndDownloads()
         FreshConfig()
         File.Delete(Local & "/WSI/Update/Auto/version.txt")
         File.Delete(Local & "/WSI/Update/WSI_Setup_6.exe")
-        Dim before = Count(Started("WSI_Setup_6.exe", 0))
+        Dim before = Lines(Started("WSI_Setup_6.exe", 0), "Update\WSI_Setup_6.exe")
         Dim text = "", checkedAtLoad = False
         Run(Sub()
                 Dim d = Global.My.MyProject.Forms.AutoUpdate_Download
@@ -203,7 +199,7 @@ Public Class JobTests
         Assert.True(checkedAtLoad)
         Assert.Equal("0", ReadXML.Read(UserXml, "UserConfig", "AutoUpdate"))
         Assert.True(File.Exists(Local & "/WSI/Update/WSI_Setup_6.exe"))
-        Assert.Equal(before + 1, Count(Started("Update\WSI_Setup_6.exe", before + 1)))
+        Assert.Equal(before + 1, Lines(Started("Update\WSI_Setup_6.exe", before + 1), "Update\WSI_Setup_6.exe"))
     End Sub
 
     <Fact>

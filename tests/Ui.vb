@@ -140,9 +140,14 @@ Friend Module Ui
         Dim deadline = DateTime.Now.AddSeconds(20)
         Do
             log = File.ReadAllText(Environment.GetEnvironmentVariable("STUBS_LOG"))
-            If log.Split({vbLf}, StringSplitOptions.None).Count(Function(l) l.Contains(text)) >= times OrElse DateTime.Now > deadline Then Return log
+            If Lines(log, text) >= times OrElse DateTime.Now > deadline Then Return log
             Thread.Sleep(100)
         Loop
+    End Function
+
+    ''' <summary>How many lines of the stand-ins' log hold that text.</summary>
+    Friend Function Lines(ByVal log As String, ByVal text As String) As Integer
+        Return log.Split({vbLf}, StringSplitOptions.None).Count(Function(l) l.Contains(text))
     End Function
 
     ''' <summary>Serves version.txt with another build for the length of body.</summary>
