@@ -18,7 +18,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub SplashShowsTitleAndVersionAndOffersTheNewerBuild()
+    Public Sub SplashShowsTitleAndVersionAndOffersTheNewerBuildWhileAutoUpdateIsOn()
         File.Delete(Local & "/WSI/Update/Auto/version.txt")
         Dim title = "", version = "", offered As String = Nothing
         Run(Sub()
@@ -33,6 +33,22 @@ Public Class JobTests
         Assert.Equal("Version: 1.0.0 (Build 5)", version)
         Assert.True(File.Exists(Local & "/WSI/Update/Auto/version.txt"))
         Assert.Equal("You are running Build 5 whilst the newest currently available verison is Build 6", offered)
+
+        ' With automatic updates switched off, the next start neither fetches version.txt nor asks.
+        File.Delete(Local & "/WSI/Update/Auto/version.txt")
+        ReadXML.Modify(UserXml, "UserConfig", "AutoUpdate", "0")
+        Try
+            Dim boxes = Run(Sub()
+                                Global.My.MyProject.Forms.SplashScreen.Show()
+                                Dim until = DateTime.Now.AddSeconds(3)
+                                Pump(Function() DateTime.Now > until)
+                                Global.My.MyProject.Forms.SplashScreen.Close()
+                            End Sub)
+            Assert.Empty(boxes)
+            Assert.False(File.Exists(Local & "/WSI/Update/Auto/version.txt"))
+        Finally
+            ReadXML.Modify(UserXml, "UserConfig", "AutoUpdate", "1")
+        End Try
     End Sub
 
     <Fact>

@@ -30,8 +30,11 @@ Public NotInheritable Class SplashScreen
 
         ' The update check runs off the UI thread so the splash stays responsive. Its message
         ' boxes and dialog therefore open from this thread, not from the form's.
-        Dim updateThread As New Thread(AddressOf Autoupdate_check)
-        updateThread.Start()
+        ' It runs unless User.xml stores AutoUpdate 0; a first start, before User.xml exists, runs it.
+        If ReadXML.Read(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Config\User.xml", "UserConfig", "AutoUpdate") <> "0" Then
+            Dim updateThread As New Thread(AddressOf Autoupdate_check)
+            updateThread.Start()
+        End If
     End Sub
 
     Public Sub Autoupdate_check()
