@@ -7,21 +7,24 @@ Module DownloadClass
         Dim FName As String = String.Empty
 
         Try
-            Dim wc As New System.Net.WebClient
+            Using wc As New System.Net.WebClient
             Darn = Link
-            If Link = "" Then
-                Link = Environment.CurrentDirectory
+            If Path = "" Then
+                Path = Environment.CurrentDirectory
             End If
             FName = System.IO.Path.GetFileName(Darn.Substring(Darn.LastIndexOf("/") + 1))
             If Not File.Exists(Path) Then
                 Directory.CreateDirectory(Path)
             End If
             wc.DownloadFile(Darn, Path + "\" + FName)
+            End Using
 
         Catch lol As System.Net.HttpListenerException
             MsgBox("Error accessing " & Darn & " - " & lol.Message)
+            Return 1
         Catch bsod As Exception
             MsgBox("Error accessing " & Darn & " - " & bsod.Message)
+            Return 1
 
         End Try
 

@@ -5,7 +5,7 @@ Module ReadXML
         Dim DictonaryFile As String = File
         Dim ReplyDict As String = String.Empty
         If Not System.IO.File.Exists(DictonaryFile) Then
-            Return False
+            Return ""
         End If
         Dim docXML As XmlDocument = New XmlDocument
         docXML.XmlResolver = Nothing
@@ -19,7 +19,7 @@ Module ReadXML
         If (ReplyDict <> "") Then
             Return ReplyDict
         End If
-        Return "Value does not exist"
+        Return ReplyDict
     End Function
     Public Function Modify(ByVal File As String, ByVal MainElement As String, ByVal ChildElement As String, ByVal Value As String)
         Dim DictonaryFile As String = File
