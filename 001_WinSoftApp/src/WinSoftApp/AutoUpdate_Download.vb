@@ -57,7 +57,7 @@ Public Class AutoUpdate_Download
         'Parts(0) = "1330"
         'Parts(1) = "link to download"
         'Parts(2) = "Name of File.exe"
-        GetFile(Parts(1), Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Update\")
+        If GetFile(Parts(1), Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Update\") <> 0 Then Return
         Try
             Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Update\" & Path.GetFileName(Parts(2)))
         Catch ex As Exception

@@ -142,7 +142,10 @@ Public Class MainWindow
             DataGridView1.Rows(TheRowIndex).Selected = True
 
         Catch ex As Exception
-            'Do nothing
+            ' A row that cannot be read leaves nothing of the previous one to download.
+            Download_URL = ""
+            cleanFolderName = ""
+            ExeFile = ""
         End Try
 
     End Sub
@@ -165,7 +168,7 @@ Public Class MainWindow
         Dim ChosenFolder As String = Downloads & "\" & cleanFolderName
 
         Try
-            DownloadClass.GetFile(Download_URL, ChosenFolder)
+            If DownloadClass.GetFile(Download_URL, ChosenFolder) <> 0 Then Return
 
         Catch ex As Exception
 

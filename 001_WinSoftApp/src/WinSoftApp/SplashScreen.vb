@@ -43,9 +43,9 @@ Public NotInheritable Class SplashScreen
         Dim zFileVersion As String
 
         Try
-            ' If the ping throws, the check stops after telling the user and nothing is
-            ' downloaded.
-            My.Computer.Network.Ping("update-server.example")
+            ' If the ping throws or goes unanswered, the check stops after telling the user and
+            ' nothing is downloaded.
+            If Not My.Computer.Network.Ping("update-server.example") Then Throw New Net.NetworkInformation.PingException("update-server.example")
         Catch ex As Exception
             MsgBox("Unable to coneect to server. It may be having difficulties or your internet connection may be having problems.")
             Return
@@ -53,8 +53,9 @@ Public NotInheritable Class SplashScreen
 
         ' Retrieve version file
         ' The download goes into WSI\Update\Auto under local application data, and the
-        ' reader below expects version.txt in that same folder.
-        DownloadClass.GetFile(My.Resources.Update_URL, Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Update\Auto\")
+        ' reader below expects version.txt in that same folder. A failed download (already told)
+        ' ends the check.
+        If DownloadClass.GetFile(My.Resources.Update_URL, Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Update\Auto\") <> 0 Then Return
 
         ' check if new version is present
         Using srReadVersionNumber As New StreamReader(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Update\Auto\version.txt")

@@ -10,16 +10,22 @@ Public Class UpdateManager
         Status.Text = "Connecting..."
         UpdateCheck_progressbar.Value = 1
         Try
-            My.Computer.Network.Ping("update-server.example")
+            If Not My.Computer.Network.Ping("update-server.example") Then Throw New Net.NetworkInformation.PingException("update-server.example")
         Catch ex As Exception
             MsgBox("Unable to coneect to server. It may be having difficulties or your internet connection may be having problems.")
             Status.Text = "Error - unable to connect. Please try again later!"
+            Start_UpdateCheck.Enabled = True
+            Return
         End Try
         Status.Text = "Connected to Version Server."
         UpdateCheck_progressbar.PerformStep()
         Status.Text = "Downloading Version File..."
         UpdateCheck_progressbar.PerformStep()
-        DownloadClass.GetFile(My.Resources.Update_URL, Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Version\")
+        If DownloadClass.GetFile(My.Resources.Update_URL, Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Version\") <> 0 Then
+            Status.Text = "Error downloading the version file. Please try again later!"
+            Start_UpdateCheck.Enabled = True
+            Return
+        End If
         Status.Text = "Version File Download - Complete!"
         UpdateCheck_progressbar.Value = 5
         Status.Text = "Opening Version file..."
@@ -61,14 +67,15 @@ Public Class UpdateManager
         Dim words As String() = phrase.Split(New Char() {","c})
         IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Update\")
         Try
-            DownloadClass.GetFile(words(1), Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Update\")
+            If DownloadClass.GetFile(words(1), Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Update\") <> 0 Then Throw New Net.WebException(words(1))
         Catch ex As Exception
             Status.Text = "Error downloading update. Please try again later."
             UpdateCheck_progressbar.Value = 0
+            Return
         End Try
         UpdateCheck_progressbar.Value = 5
         Status.Text = "Download complete. Launching installer..."
-        Dim myVariable As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Update\" + words(2)
+        Dim myVariable As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Update\" + IO.Path.GetFileName(words(2))
         Try
             Process.Start(myVariable)
         Catch ex As Exception
