@@ -27,8 +27,8 @@ Public Class InternetChecks
     Public Shared Function CheckInternetSvr() As Boolean
         MainWindow.ConnectImage.Image = My.Resources.world
         Try
-            My.Computer.Network.Ping("google.com")
-            My.Computer.Network.Ping("bing.com")
+            If Not My.Computer.Network.Ping("google.com") Then Throw New PingException("google.com")
+            If Not My.Computer.Network.Ping("bing.com") Then Throw New PingException("bing.com")
         Catch ex As Exception
             MySQLManager.InternetConnection = False
             MainWindow.ConnectImage.Image = My.Resources.world_delete
@@ -36,9 +36,10 @@ Public Class InternetChecks
             Return False
         End Try
         ' If we are able to ping google than the internet is online.
+        ' Then the repo server that MySQLManager connects to must answer as well.
         Try
             If MySQLManager.InternetConnection = True Then
-                    My.Computer.Network.Ping("google.com")
+                    If Not My.Computer.Network.Ping(MySQLManager.Host) Then Throw New PingException(MySQLManager.Host)
             End If
         Catch ex As Exception
             MySQLManager.ServerDown = True

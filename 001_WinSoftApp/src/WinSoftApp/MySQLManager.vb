@@ -11,7 +11,7 @@ Module MySQLManager
     Public ServerDown As Boolean = False
     Private file As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Config\Repo.xml"
     Private Port As String = ReadXML.Read(file, "RepoConfig", "RepoPort")
-    Private Host As String = ReadXML.Read(file, "RepoConfig", "RepoServer")
+    Public Host As String = ReadXML.Read(file, "RepoConfig", "RepoServer")
     Private User As String = ReadXML.Read(file, "RepoConfig", "RepoUser")
     Private Password As String = ReadXML.Read(file, "RepoConfig", "RepoPass")
     Private DB As String = ReadXML.Read(file, "RepoConfig", "RepoDatabase")
@@ -22,9 +22,10 @@ Module MySQLManager
 
     Public Function Connect() As Boolean
         Try
-            con.ConnectionString = "Data Source=" + Host + ";Database=" + DB + ";Uid=" + User + ";Pwd=" + Password + ";"
+            con.ConnectionString = "Data Source=" + Host + ";Port=" + Port + ";Database=" + DB + ";Uid=" + User + ";Pwd=" + Password + ";"
             con.Open()
             MainWindow.DBimage.Image = My.Resources.database_link
+            Return True
         Catch myerror As MySqlException
             InternetChecks.ServerDown()
             MainWindow.DBimage.Image = My.Resources.database_error
@@ -32,7 +33,7 @@ Module MySQLManager
         Return False
     End Function
     Public Sub LoadData(ByVal query As String, ByVal cat As String)
-        Dim connectionString As String = "Data Source=" + Host + ";Database=" + DB + ";Uid=" + User + ";Pwd=" + Password + ";"
+        Dim connectionString As String = "Data Source=" + Host + ";Port=" + Port + ";Database=" + DB + ";Uid=" + User + ";Pwd=" + Password + ";"
         conn = New MySqlConnection(connectionString)
         Dim querysearch As String = "%" + query + "%"
         If query = "" Then
@@ -59,6 +60,9 @@ Module MySQLManager
             da.Fill(ds, "software")
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Return
+        Finally
+            conn.Close()
         End Try
         bsource.DataSource = ds.Tables("software")
         MainWindow.DataGridView1.DataSource = bsource
