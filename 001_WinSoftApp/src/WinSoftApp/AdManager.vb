@@ -13,8 +13,11 @@ Module AdManager
     ''' </summary>
     Public Function GetAd(ByVal url As String)
 
+        ' An ad that cannot be fetched, as when offline, also leaves the previous ad in place.
+        Try
         Dim webClient As New WebClient
         Dim HttResult As Byte() = webClient.DownloadData(url)
+        webClient.Dispose()
         Dim ms As New MemoryStream(HttResult)
 
         Try
@@ -22,6 +25,8 @@ Module AdManager
             My.Forms.MainWindow.AdPictureBox.Image = New Bitmap(ms)
         Catch ex As Exception
 
+        End Try
+        Catch ex As WebException
         End Try
 
 
