@@ -127,6 +127,27 @@ Public Class JobTests
         Assert.True(File.Exists(Home & "/WELVOLIA Downloads/Lockbox/LockboxSetup.exe"))
         Assert.Contains("LockboxSetup.exe", Started("LockboxSetup.exe"))
         Assert.Equal({Home & "\WELVOLIA Downloads\\Lockbox\LockboxSetup.exe"}, boxes)
+
+        ' With no folder stored, the download goes to My Documents\WSI Downloads.
+        ReadXML.Modify(UserXml, "UserConfig", "Downloads", "")
+        Run(Sub()
+                Dim w = Main()
+                SelectTitle(w, "Star Racer")
+                w.Btn_download.PerformClick()
+            End Sub)
+        Assert.True(File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "/WSI Downloads/Star Racer/StarRacerSetup.exe"))
+
+        ' A download that fails is told, and nothing is started.
+        Unserved("apps/StarRacerSetup.exe", Sub()
+                                                  boxes = Run(Sub()
+                                                                  Dim w = Main()
+                                                                  SelectTitle(w, "Star Racer")
+                                                                  w.Btn_download.PerformClick()
+                                                              End Sub)
+                                              End Sub)
+        Assert.Equal(1, boxes.Count)
+        Assert.StartsWith("Error accessing http://update-server.example/apps/StarRacerSetup.exe", boxes(0))
+        FreshConfig()
     End Sub
 
     <Fact>
@@ -179,6 +200,24 @@ Public Class JobTests
         File.Delete(Local & "/WSI/Update/WSI_Setup_6.exe")
         Dim before = Started("WSI_Setup_6.exe", 0)
         Dim w As MainWindow = Nothing, available = False, status = ""
+
+        ' An installer that cannot be downloaded is not started, and Download stays offered.
+        Unserved("update/WSI_Setup_6.exe", Sub()
+                                                 Run(Sub()
+                                                         w = Main()
+                                                         Dim manager = Global.My.MyProject.Forms.UpdateManager
+                                                         manager.Show()
+                                                         manager.Start_UpdateCheck.PerformClick()
+                                                         manager.Download_Update.PerformClick()
+                                                         status = manager.Status.Text
+                                                         available = manager.Visible
+                                                         manager.Close()
+                                                     End Sub)
+                                             End Sub)
+        Assert.Equal("Error downloading update. Please try again later.", status)
+        Assert.True(available)
+        Assert.False(w.IsDisposed)
+
         Run(Sub()
                 w = Main()
                 Dim manager = Global.My.MyProject.Forms.UpdateManager
@@ -216,6 +255,17 @@ Public Class JobTests
         Assert.Equal("0", ReadXML.Read(UserXml, "UserConfig", "AutoUpdate"))
         Assert.True(File.Exists(Local & "/WSI/Update/WSI_Setup_6.exe"))
         Assert.Equal(before + 1, Lines(Started("Update\WSI_Setup_6.exe", before + 1), "Update\WSI_Setup_6.exe"))
+
+        ' A download that fails is told, and nothing is started.
+        Dim boxes As List(Of String) = Nothing
+        Unserved("update/WSI_Setup_6.exe", Sub() boxes = Run(Sub()
+                                                                       Dim d = Global.My.MyProject.Forms.AutoUpdate_Download
+                                                                       d.Show()
+                                                                       d.Download.PerformClick()
+                                                                       d.CloseForm.PerformClick()
+                                                                   End Sub))
+        Assert.Equal(1, boxes.Count)
+        Assert.StartsWith("Error accessing http://update-server.example/update/WSI_Setup_6.exe", boxes(0))
     End Sub
 
     <Fact>
@@ -240,6 +290,9 @@ Public Class JobTests
                 w.AdPictureBox.Image = Nothing
                 AdManager.GetAd(Global.My.Resources.WSI_Ad_URL)
                 Assert.NotNull(w.AdPictureBox.Image)
+                Dim shown = w.AdPictureBox.Image
+                Unserved("ad.png", Sub() AdManager.GetAd(Global.My.Resources.WSI_Ad_URL))
+                Assert.Same(shown, w.AdPictureBox.Image)
             End Sub)
     End Sub
 

@@ -161,4 +161,15 @@ Friend Module Ui
             File.WriteAllText(served, original)
         End Try
     End Sub
+
+    ''' <summary>Takes one served file (a path under the server's root) away for the length of body.</summary>
+    Friend Sub Unserved(ByVal name As String, ByVal body As Action)
+        Dim served = Path.Combine(Environment.GetEnvironmentVariable("STUBS_WWW"), name)
+        File.Move(served, served & ".away")
+        Try
+            body()
+        Finally
+            File.Move(served & ".away", served)
+        End Try
+    End Sub
 End Module
