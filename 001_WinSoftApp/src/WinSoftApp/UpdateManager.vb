@@ -75,14 +75,14 @@ Public Class UpdateManager
         End Try
         UpdateCheck_progressbar.Value = 5
         Status.Text = "Download complete. Launching installer..."
-        Dim myVariable As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Update\" + IO.Path.GetFileName(words(2))
+        Dim installerPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\WSI\Update\" + IO.Path.GetFileName(words(2))
         Try
-            Process.Start(myVariable)
+            Process.Start(installerPath)
         Catch ex As Exception
             MsgBox("Error executing file. Please try re-opening the update manager or executing the file manually from the Update folder of this installation.", MsgBoxStyle.Critical)
             MsgBox(ex.ToString)
             MsgBox(words(2))
-            MsgBox(myVariable)
+            MsgBox(installerPath)
         End Try
         UpdateCheck_progressbar.Value = 10
         Me.Close()
