@@ -40,7 +40,7 @@ Public NotInheritable Class SplashScreen
     Public Sub Autoupdate_check()
         'Auto Update at Startup
 
-        Dim zFileVersion As String
+        Dim versionLine As String
 
         Try
             ' If the ping throws or goes unanswered, the check stops after telling the user and
@@ -59,15 +59,15 @@ Public NotInheritable Class SplashScreen
 
         ' check if new version is present
         Using srReadVersionNumber As New StreamReader(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\WSI\Update\Auto\version.txt")
-            zFileVersion = srReadVersionNumber.ReadLine()
+            versionLine = srReadVersionNumber.ReadLine()
         End Using
 
-        Dim zVersionNumber() As String = zFileVersion.Split(","c)
+        Dim versionFields() As String = versionLine.Split(","c)
         ' Only the first comma-separated field of the first line of version.txt is
         ' compared, as a whole number, against the Build_Version resource. If that line is
         ' empty or the field is not numeric, the conversion throws on this background
         ' thread.
-        If CInt(zVersionNumber(0)) > CDbl(My.Resources.Build_Version) Then
+        If CInt(versionFields(0)) > CDbl(My.Resources.Build_Version) Then
             Dim win As New AutoUpdate_Download()
             win.ShowDialog()
         End If
